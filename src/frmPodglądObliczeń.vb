@@ -1,0 +1,3 @@
+Public Class frmPodglądObliczeń
+
+End Class
