@@ -35,6 +35,7 @@ Public Class Licencja
     <Fact>
     Public Sub NowyProjektWypelniaFormularze()
         Dim formy = Global.QuadaRex.My.MyProject.Forms
+        formy.frmMain = Nothing       'nowe okno główne, tak jak przy starcie programu
         formy.frmMain.Show()
         Application.DoEvents()
 
