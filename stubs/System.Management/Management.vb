@@ -13,7 +13,7 @@ Namespace System.Management
     Public Class ManagementObject
         Public ReadOnly Property Properties As New Dictionary(Of String, PropertyData)
 
-        Friend Sub New(ByVal nazwa As String, ByVal wartosc As Object)
+        Friend Sub Ustaw(ByVal nazwa As String, ByVal wartosc As Object)
             Properties(nazwa) = New PropertyData With {.Value = wartosc}
         End Sub
     End Class
@@ -46,12 +46,15 @@ Namespace System.Management
                         Dim model As Integer = If(pola.ContainsKey("model"), pola("model"), 0)
                         Dim krok As Integer = If(pola.ContainsKey("stepping"), pola("stepping"), 0)
                         Dim sygnatura As Integer = krok Or ((model And &HF) << 4) Or (Math.Min(rodzina, 15) << 8) Or ((model >> 4) << 16) Or ((rodzina - Math.Min(rodzina, 15)) << 20)
-                        wynik.Add(New ManagementObject("ProcessorId", sygnatura.ToString("X16")))
+                        Dim procesor As New ManagementObject
+                        procesor.Ustaw("ProcessorId", sygnatura.ToString("X16"))
+                        wynik.Add(procesor)
                     Next
                 Case "Win32_NetworkAdapterConfiguration"
                     For Each karta As String In Directory.GetDirectories("/sys/class/net")
-                        Dim adapter As New ManagementObject("IPEnabled", File.ReadAllText(Path.Combine(karta, "operstate")).Trim() = "up")
-                        adapter.Properties("MacAddress") = New PropertyData With {.Value = File.ReadAllText(Path.Combine(karta, "address")).Trim().ToUpperInvariant()}
+                        Dim adapter As New ManagementObject
+                        adapter.Ustaw("IPEnabled", File.ReadAllText(Path.Combine(karta, "operstate")).Trim() = "up")
+                        adapter.Ustaw("MacAddress", File.ReadAllText(Path.Combine(karta, "address")).Trim().ToUpperInvariant())
                         wynik.Add(adapter)
                     Next
             End Select
