@@ -95,6 +95,8 @@ Public Class frmMain
     ''' </summary>
     Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
         Dim g As Graphics = e.Graphics
+        'po nieudanym odczycie pliku ds może być pusty lub niepełny - wtedy nic nie rysujemy
+        If ds.Tables("Ściana").Rows.Count < 4 Or ds.Tables("SBN").Rows.Count < 4 Or ds.Tables("Wieniec").Rows.Count < 12 Then Exit Sub
         Dim lo As Double = Val(ds.Tables("Ściana").Rows(0)(1))      'otwór [cm]
         Dim ln As Double = Val(ds.Tables("SBN").Rows(2)(1))         'długość belki [cm]
         If lo <= 0 Or ln < lo Then Exit Sub

@@ -106,6 +106,18 @@ Public Class PlikiIWyniki
         Assert.True(rozne)
     End Sub
 
+    <Fact>
+    Public Sub PlikNieBedacyProjektemNieZamykaRysunku()
+        Dim plik As String = Path.Combine(Path.GetTempPath(), "zly" & Guid.NewGuid().ToString("N") & ".sbn")
+        File.WriteAllText(plik, "<nie xml")
+        Assert.ThrowsAny(Of Exception)(Sub() OtworzPlik(plik))
+        File.Delete(plik)
+        Dim obraz As New Bitmap(formy.frmMain.PictureBox1.Width, formy.frmMain.PictureBox1.Height)
+        formy.frmMain.PictureBox1.DrawToBitmap(obraz, New Rectangle(Point.Empty, obraz.Size))
+        NowyPlik()
+        Assert.True(Rysunek().GetPixel(obraz.Width \ 2, 100) <> obraz.GetPixel(obraz.Width \ 2, 100))
+    End Sub
+
     Private Function Rysunek() As Bitmap
         formy.frmMain.PictureBox1.Refresh()
         Application.DoEvents()
