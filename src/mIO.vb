@@ -570,6 +570,7 @@ Public Module mIO
         openFileDialog1.Filter = "pliki QUADAREX (*.sbn) | *.sbn"
 
         Const runtwice As Integer = 2
+        Dim kopia As DataSet = ds.Copy()
         Try
             If (openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
 
@@ -599,8 +600,10 @@ Public Module mIO
 
             End If
         Catch ex As Exception
-            ' Only the message is shown; ds may be left cleared or partly filled if reading failed
-            ' midway.
+            ' If reading failed, ds gets back the rows it held before the read, so the project
+            ' still on the form can be computed and saved.
+            ds.Clear()
+            ds.Merge(kopia)
             MsgBox(ex.Message)
         End Try
 

@@ -118,6 +118,31 @@ Public Class PlikiIWyniki
         Assert.True(Rysunek().GetPixel(obraz.Width \ 2, 100) <> obraz.GetPixel(obraz.Width \ 2, 100))
     End Sub
 
+    <Fact>
+    Public Sub NieudaneOtwarcieZostawiaProjektDoObliczenia()
+        Dim plik As String = Path.Combine(Path.GetTempPath(), "zly" & Guid.NewGuid().ToString("N") & ".sbn")
+        File.WriteAllText(plik, "<nie xml")
+        formy.frmMain.TextBox5.Text = "300"
+        formy.frmMain.Button2.PerformClick()
+        Dim wynik As String = formy.frmMain.Label18.Text
+        ' Okno pliku i komunikat obsługuje zegar, jak użytkownik: wpisuje nazwę pliku i zatwierdza.
+        Dim glowne As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+        Dim zegar As New Timer With {.Interval = 500, .Enabled = True}
+        AddHandler zegar.Tick, Sub()
+                                   Dim okno As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                   If okno Is glowne Then Exit Sub
+                                   If TypeOf okno.ActiveControl Is ComboBox Then okno.ActiveControl.Text = plik
+                                   okno.AcceptButton.PerformClick()
+                               End Sub
+        OtworzPlik()
+        zegar.Dispose()
+        File.Delete(plik)
+        Assert.Equal("300", formy.frmMain.TextBox5.Text)
+        formy.frmMain.Label18.Text = ""
+        formy.frmMain.Button2.PerformClick()
+        Assert.Equal(wynik, formy.frmMain.Label18.Text)
+    End Sub
+
     Private Function Rysunek() As Bitmap
         formy.frmMain.PictureBox1.Refresh()
         Application.DoEvents()
