@@ -24,6 +24,9 @@ Public Class frmRaport
         gfx.DrawImage(oldImage, 0, 0, newImage.Width + 1, newImage.Height + 1)
 
         Clipboard.SetImage(newImage)
+        gfx.Dispose()
+        oldImage.Dispose()
+        newImage.Dispose()
     End Sub
 
 

@@ -32,6 +32,9 @@ Module mBitmapKonwerter
         Gx.ReleaseHdc(hdcc)
         Pich.ReleaseHdc(hdccMAIN)
         Clipboard.SetImage(Img.Clone)
+        Pich.Dispose()
+        Gx.Dispose()
+        Img.Dispose()
     End Sub
 
     Public Sub ZapisywanieBitmapy()

@@ -55,16 +55,19 @@ Module mGraphics
         Dim StartPoint As New Point(Pt.X, Pt.Y)
         Dim EndPoint As New Point(Pt.X, Pt.Y - 25)
         DrawLine(myGraphics, myPen, StartPoint, EndPoint)
+        myPen.Dispose()
         myPen = New Pen(Brushes.ForestGreen, 2)
 
         StartPoint = New Point(Pt.X, Pt.Y)
         EndPoint = New Point(Pt.X - 5, Pt.Y - 10)
         DrawLine(myGraphics, myPen, StartPoint, EndPoint)
+        myPen.Dispose()
 
         myPen = New Pen(Brushes.ForestGreen, 1)
         StartPoint = New Point(Pt.X - 2, Pt.Y - 4)
         EndPoint = New Point(Pt.X + 5, Pt.Y - 10)
         DrawLine(myGraphics, myPen, StartPoint, EndPoint)
+        myPen.Dispose()
 
     End Sub
     ''' <summary>

@@ -571,6 +571,7 @@ Public Module mIO
 
         Const runtwice As Integer = 2
         Dim kopia As DataSet = ds.Copy()
+        Dim reader As XmlReader = Nothing
         Try
             If (openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
 
@@ -582,7 +583,7 @@ Public Module mIO
                     ' With the resolver set to Nothing, a DTD is parsed but nothing it references
                     ' outside the file is fetched.
                     settings.XmlResolver = Nothing
-                    Dim reader As XmlReader = XmlReader.Create(openFileDialog1.FileName, settings)
+                    reader = XmlReader.Create(openFileDialog1.FileName, settings)
 
                     ' Clear empties every table but keeps the schema. Without it ReadXml would
                     ' append the file's rows after the old ones, and ReadDataSet, which reads by
@@ -601,7 +602,8 @@ Public Module mIO
             End If
         Catch ex As Exception
             ' If reading failed, ds gets back the rows it held before the read, so the project
-            ' still on the form can be computed and saved.
+            ' still on the form can be computed and saved. The reader that failed is closed.
+            If reader IsNot Nothing Then reader.Close()
             ds.Clear()
             ds.Merge(kopia)
             MsgBox(ex.Message)
@@ -638,8 +640,9 @@ Public Module mIO
     'funkcja nowy plik
     Public Sub NowyPlik()
         ' A new project is the template nowy.sbn from the Resources folder beside the executable,
-        ' loaded like any saved file; the current save path is not changed.
+        ' loaded like any saved file; it has no save path yet, so Zapisz asks for one.
         OtworzPlik(Application.StartupPath + "\Resources\nowy.sbn")
+        filename = Nothing
     End Sub
 
     'sformatuj raport

@@ -126,9 +126,9 @@ Module mStatyka
         rds.Tables("Przypadek obciążenia").Rows(0).Item(1) = leff * 100.0#
         h0 = h1 - hn
         ' Span left between two 60° lines rising over h0, each covering h0/√3 horizontally. For
-        ' example, leff 2.10 m and h0 0.90 m give l0 = 2.10 − 1.04 = 1.06 m. l0 is used only by
-        ' the case B floor moment.
-        l0 = leff - 2 * (h0 / (System.Math.Sqrt(3.0#)))
+        ' example, leff 2.10 m and h0 0.90 m give l0 = 2.10 − 1.04 = 1.06 m. When the lines meet
+        ' below the floor, no span is left and l0 is 0. l0 is used only by the case B floor moment.
+        l0 = System.Math.Max(0.0#, leff - 2 * (h0 / (System.Math.Sqrt(3.0#))))
         ' Case A applies when the masonry above the opening (h0 + h2 + h) is lower than an
         ' equilateral triangle over leff, whose height is leff·√3/2. For example, leff = 2.10 m
         ' gives 1.82 m. In case B the wall height is taken as that triangle height.
@@ -160,7 +160,7 @@ Module mStatyka
                 rds.Tables("Momenty obliczeniowe").Rows(3).Item(1) = System.Math.Round(Msd_npr * 0.001, 2)
                 Msd = Msd_sc + Msd_s + Msd_d + Msd_npr
                 rds.Tables("ULS").Rows(0).Item(1) = System.Math.Round(Msd * 0.001, 2)
-                Vsd = (qd_sc + qd_s + qd_npr + qd_d) / 2.0#
+                Vsd = (qd_sc + qd_s + qd_npr + qd_d) * leff / 2.0#
                 rds.Tables("ULS").Rows(1).Item(1) = System.Math.Round(Vsd * 0.001, 2)
 
             Case "B"
@@ -184,7 +184,7 @@ Module mStatyka
                 rds.Tables("Momenty obliczeniowe").Rows(3).Item(1) = System.Math.Round(Msd_npr * 0.001, 2)
                 Msd = Msd_sc + Msd_s + Msd_npr
                 rds.Tables("ULS").Rows(0).Item(1) = System.Math.Round(Msd * 0.001, 2)
-                Vsd = (0.5 * qd_sc * leff + qd_s + qd_npr + qd_d) / 2.0#
+                Vsd = (0.5 * qd_sc + qd_s + qd_npr + qd_d) * leff / 2.0#
                 rds.Tables("ULS").Rows(1).Item(1) = System.Math.Round(Vsd * 0.001, 2)
         End Select
 
@@ -361,7 +361,7 @@ Module mStatyka
         '***************************************************************
         '*                   Obliczenie zarysowania wieńca             *
         '***************************************************************
-        Dim szc1 As Double = 0.1 * (alfat * Mka_w) / I2 * (d - Xc)
+        Dim szc1 As Double = (alfat * Mka_w) / I2 * (d - Xc)
         ' Steel stress is shown in MPa through the 1e-6 factor.
         rds.Tables("obliczenie zarysowania wieńca").Rows(0).Item(1) = System.Math.Round(szc1 * 0.000001, 0)
         Dim sk_a1 As Double = b * 2.5 * (h - d)

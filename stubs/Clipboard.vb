@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Stand-in for the clipboard's image calls (stubs/): under Mono Clipboard.GetImage returns
-''' Nothing, so the image is also kept in the process. Each call is handed on to
-''' System.Windows.Forms.Clipboard as well.
+''' Nothing, so a copy of the image is also kept in the process, as the clipboard keeps its own
+''' copy. Each call is handed on to System.Windows.Forms.Clipboard as well.
 ''' </summary>
 Friend Class Clipboard
     Private Shared obraz As Image
@@ -12,8 +12,8 @@ Friend Class Clipboard
     End Sub
 
     Public Shared Sub SetImage(ByVal image As Image)
-        obraz = image
-        System.Windows.Forms.Clipboard.SetImage(image)
+        obraz = CType(image.Clone(), Image)
+        System.Windows.Forms.Clipboard.SetImage(obraz)
     End Sub
 
     Public Shared Function GetImage() As Image

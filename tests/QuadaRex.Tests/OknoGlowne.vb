@@ -63,12 +63,13 @@ Public Class OknoGlowne
         Run()
         Assert.Equal("A", mIO.rds.Tables("Przypadek obciążenia").Rows(1)(1))
         Assert.Equal(4.59, CDbl(mIO.rds.Tables("ULS").Rows(0)(1)))
-        Assert.Equal(14.19, CDbl(mIO.rds.Tables("ULS").Rows(1)(1)))
+        Assert.Equal(17.88, CDbl(mIO.rds.Tables("ULS").Rows(1)(1)))
         Assert.Equal("Mrd,n + Mrd,w = 6.70 + 34.29 = 40.99 kNm > Msd = 4.59 kNm (11%)", formy.frmMain.Label18.Text)
         Assert.Equal(Color.Blue, formy.frmMain.Label18.ForeColor)
-        Assert.StartsWith("Vrd,n + Vrd,w = 20.20 + 33.05 = 53.25 kNm > Vsd = 14.19 kNm", formy.frmMain.Label19.Text)
+        Assert.StartsWith("Vrd,n + Vrd,w = 20.20 + 33.05 = 53.25 kNm > Vsd = 17.88 kNm (34%)", formy.frmMain.Label19.Text)
         Assert.StartsWith("Mka_n + Mka_w = 12.09 + ", formy.frmMain.Label21.Text)
         Assert.Equal(Color.Blue, formy.frmMain.Label21.ForeColor)
+        Assert.Equal(745.0, CDbl(mIO.rds.Tables("obliczenie zarysowania wieńca").Rows(0)(1)))
     End Sub
 
     <Fact>
@@ -79,8 +80,13 @@ Public Class OknoGlowne
         Assert.Equal("B", mIO.rds.Tables("Przypadek obciążenia").Rows(1)(1))
         Assert.Equal(0.0, CDbl(mIO.rds.Tables("Momenty obliczeniowe").Rows(0)(1)))
         Assert.Equal(5.36, CDbl(mIO.rds.Tables("ULS").Rows(0)(1)))
-        Assert.Equal(15.56, CDbl(mIO.rds.Tables("ULS").Rows(1)(1)))
+        Assert.Equal(19.12, CDbl(mIO.rds.Tables("ULS").Rows(1)(1)))
         Assert.Equal(Color.Blue, formy.frmMain.Label18.ForeColor)
+
+        formy.frmMain.TextBox6.Text = "150"       'strop ponad trójkątem: nie obciąża nadproża
+        WriteDataSet()
+        Run()
+        Assert.Equal(0.0, CDbl(mIO.rds.Tables("Momenty obliczeniowe").Rows(2)(1)))
     End Sub
 
     <Fact>

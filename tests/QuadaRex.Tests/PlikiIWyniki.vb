@@ -42,7 +42,19 @@ Public Class PlikiIWyniki
         Assert.Equal("30", formy.frmMain.TextBox19.Text)
         Assert.True(formy.frmSettings.CheckBox3.Checked)
         Assert.Contains(Path.GetFileNameWithoutExtension(plik) & " - BELLAVEX", formy.frmMain.Text)
+
+        ' Nowy projekt nie ma ścieżki: Zapisz pyta o nią i nie nadpisuje otwartego wcześniej pliku.
+        Dim drugi As String = Path.Combine(Path.GetTempPath(), "drugi" & Guid.NewGuid().ToString("N") & ".sbn")
+        NowyPlik()
+        Dim zegar As Timer = OdpowiadajOknom(drugi)
+        ZapiszPlik()
+        zegar.Dispose()
+        OtworzPlik(plik)
+        Assert.Equal("180", formy.frmMain.TextBox5.Text)
+        OtworzPlik(drugi)
+        Assert.Equal("120", formy.frmMain.TextBox5.Text)
         File.Delete(plik)
+        File.Delete(drugi)
     End Sub
 
     <Fact>
@@ -125,15 +137,7 @@ Public Class PlikiIWyniki
         formy.frmMain.TextBox5.Text = "300"
         formy.frmMain.Button2.PerformClick()
         Dim wynik As String = formy.frmMain.Label18.Text
-        ' Okno pliku i komunikat obsługuje zegar, jak użytkownik: wpisuje nazwę pliku i zatwierdza.
-        Dim glowne As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-        Dim zegar As New Timer With {.Interval = 500, .Enabled = True}
-        AddHandler zegar.Tick, Sub()
-                                   Dim okno As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                                   If okno Is glowne Then Exit Sub
-                                   If TypeOf okno.ActiveControl Is ComboBox Then okno.ActiveControl.Text = plik
-                                   okno.AcceptButton.PerformClick()
-                               End Sub
+        Dim zegar As Timer = OdpowiadajOknom(plik)
         OtworzPlik()
         zegar.Dispose()
         File.Delete(plik)
@@ -142,6 +146,19 @@ Public Class PlikiIWyniki
         formy.frmMain.Button2.PerformClick()
         Assert.Equal(wynik, formy.frmMain.Label18.Text)
     End Sub
+
+    ' Okno pliku i komunikat obsługuje zegar, jak użytkownik: wpisuje nazwę pliku i zatwierdza.
+    Private Function OdpowiadajOknom(ByVal plik As String) As Timer
+        Dim glowne As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+        Dim zegar As New Timer With {.Interval = 500, .Enabled = True}
+        AddHandler zegar.Tick, Sub()
+                                   Dim okno As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                   If okno Is glowne Then Exit Sub
+                                   If TypeOf okno.ActiveControl Is ComboBox Then okno.ActiveControl.Text = plik
+                                   okno.AcceptButton.PerformClick()
+                               End Sub
+        Return zegar
+    End Function
 
     Private Function Rysunek() As Bitmap
         formy.frmMain.PictureBox1.Refresh()
