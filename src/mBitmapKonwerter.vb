@@ -28,7 +28,7 @@ Module mBitmapKonwerter
         hdccMAIN = Pich.GetHdc()
         hdcc = Gx.GetHdc()
         BitBlt(hdccMAIN, 0, 0, dg.ClientSize.Width,
-            dg.ClientSize.Height, hdcc, 0, 0, &HCC0020)
+            dg.ClientSize.Height, hdcc, 0, 0, SRC)
         Gx.ReleaseHdc(hdcc)
         Pich.ReleaseHdc(hdccMAIN)
         Clipboard.SetImage(Img.Clone)
