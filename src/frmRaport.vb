@@ -4,7 +4,7 @@
 Public Class frmRaport
     Public Raport01 As String
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRaport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RaportLoader()
     End Sub
     Private Sub InsertImage()
@@ -14,7 +14,7 @@ Public Class frmRaport
         mBitmapKonwerter.KonwertImage(frmMain.PictureBox1)
 
         Dim iScale As Single
-        iScale = Single.Parse(0.8)
+        iScale = 0.8!
 
         Dim oldImage As New Bitmap(Clipboard.GetImage())
         ' Scales to 80%, e.g. 600x400 becomes 480x320.
