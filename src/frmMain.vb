@@ -129,7 +129,7 @@ Public Class frmMain
         For i As Integer = 0 To 6
             ZnakForce(g, New Point(xo1 + (xo2 - xo1) * i \ 6, yW - 2))
         Next
-        DrawLine(g, New Pen(Brushes.ForestGreen, 1), New Point(xo1, yW - 27), New Point(xo2, yW - 27))
+        DrawLine(g, Pens.ForestGreen, New Point(xo1, yW - 27), New Point(xo2, yW - 27))
         'wymiar otworu
         DrawLine(g, Pens.Black, New Point(xo1 - 8, yD + 12), New Point(xo2 + 8, yD + 12))
         ZnakArch(g, Pens.Black, xo1, yD + 12)
