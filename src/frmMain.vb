@@ -151,6 +151,8 @@ Public Class frmMain
             DrawRoundedRectangle(g, xn, yP + hP, CInt(bn * s2), hnP, 2, Pens.Black)
         Next
         DrawText(g, cx, yP + hP + hnP + 6, "b = " & b & " cm, h = " & h & " cm, " & pr & " x fi" & fi * 10, opis, srodek, Brushes.Black)
+        opis.Dispose()
+        srodek.Dispose()
     End Sub
 
 End Class
